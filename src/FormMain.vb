@@ -542,6 +542,7 @@ Public Class FormMain
         End If
 
         Dim bmImage As Bitmap = New Bitmap(pbConductor.Width, pbConductor.Height)
+        Dim oldImage As Image = pbConductor.Image
         pbConductor.Image = bmImage
         Dim g As Graphics = Graphics.FromImage(pbConductor.Image)
         g.FillRectangle(Brushes.Black, 0, 0, pbConductor.Width, pbConductor.Height)
@@ -557,9 +558,9 @@ Public Class FormMain
         End If
 
         pbConductor.Image = bmImage
-        Application.DoEvents()
+        pbConductor.Refresh()
         g.Dispose()
-        bmImage.Dispose()
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
 
