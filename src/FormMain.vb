@@ -28,6 +28,7 @@ Public Class FormMain
         dudBeatsStd.SelectedIndex = 2
         dudExpandRatio.SelectedIndex = 4
         dudBeatSpeed.SelectedIndex = 23
+        setMyBeats()
         myTimerStatus.intStatus = 1 ' timer stop
         myBeats.frnum = 0
         myBeats.Initialize()

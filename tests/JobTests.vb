@@ -42,4 +42,14 @@ Public Class JobTests
                  End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TempoChangeChosenBeforeTheFirstStartLetsTheFormRepaintAndStart()
+        WithForm(Sub(f)
+                     f.rbtnAccelRitrd.Checked = True
+                     f.Refresh()
+                     f.btnStartStop.PerformClick()
+                     Assert.True(WaitFor(Function() f.lbNowBeatNum.Text = "1"))
+                 End Sub)
+    End Sub
+
 End Class
