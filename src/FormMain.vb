@@ -266,7 +266,7 @@ Public Class FormMain
     End Sub
 
     Private Sub cbSound1On_CheckedChanged(sender As Object, e As EventArgs) Handles cbSound1On.CheckedChanged
-        cbSoundOn.Checked = True
+        If cbSound1On.Checked = True Then cbSoundOn.Checked = True
     End Sub
 
 #End Region
