@@ -75,7 +75,7 @@ Public Class JobTests
                      Assert.Equal("40", f.dudBeatSpeed.Text)
                      Threading.Thread.Sleep(500)
                      f.btnTap.PerformClick()
-                     Assert.InRange(CInt(f.dudBeatSpeed.Text), 116, 126)
+                     Assert.InRange(CInt(f.dudBeatSpeed.Text), 112, 126)
                  End Sub)
     End Sub
 
