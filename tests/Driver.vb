@@ -2,7 +2,7 @@
 ' while the form's own beat timer runs.
 Friend Module Driver
 
-    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+    Friend Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
     Friend Sub WithForm(test As Action(Of FormMain), Optional form As FormMain = Nothing)
         If form Is Nothing Then form = New FormMain

@@ -6,9 +6,8 @@ Public Class JobTests
     <Fact>
     Public Sub StartOpensTheMainWindowWithItsDefaultsAndTheAboutBox()
         Dim app As New Global.Awaserukun.My.MyApplication
-        Dim hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        GetType(Global.Awaserukun.My.MyApplication).GetMethod("OnCreateMainForm", hidden).Invoke(app, Nothing)
-        Dim main As FormMain = app.GetType().GetProperty("MainForm", hidden).GetValue(app)
+        GetType(Global.Awaserukun.My.MyApplication).GetMethod("OnCreateMainForm", Hidden).Invoke(app, Nothing)
+        Dim main As FormMain = app.GetType().GetProperty("MainForm", Hidden).GetValue(app)
         WithForm(Sub(f)
                      Assert.Equal("あわせるくん", f.Text)
                      Assert.Equal({"80", "4", "4", "0", "START"}, {f.dudBeatSpeed.Text, f.dudBeatsNum.Text, f.dudBeatsStd.Text, f.dudExpandRatio.Text, f.btnStartStop.Text})
