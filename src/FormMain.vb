@@ -184,9 +184,9 @@ Public Class FormMain
     End Sub
 
     Private Sub createTimer()
-        ' Each tick is one animation frame, and all beat lengths are counted in these 20 ms
+        ' Each tick is one animation frame, and all beat lengths are counted in these 30 ms
         ' frames.
-        myTimer.Interval = 20
+        myTimer.Interval = 30
         myTimer.Enabled = False
         AddHandler myTimer.Elapsed, AddressOf myTimer_Elapsed
 

@@ -1,5 +1,14 @@
-' The rules that the jobs rest on: tap-tempo limits, slider order, tempo curves and the auto stop.
+' The rules that the jobs rest on: the frame length, tap-tempo limits, slider order, tempo curves and the auto stop.
 Public Class RuleTests
+
+    <Fact>
+    Public Sub TheFramesOfABeatAt80PerMinuteLast750Milliseconds()
+        WithForm(Sub(f)
+                     f.btnStartStop.PerformClick()
+                     Dim timer As Timers.Timer = GetType(FormMain).GetField("myTimer", Hidden).GetValue(f)
+                     Assert.Equal(750.0, Beats(f).beat(1).time * timer.Interval)
+                 End Sub)
+    End Sub
 
     <Fact>
     Public Sub TapsCloserThan280MillisecondsGiveTheFastestTempo()
