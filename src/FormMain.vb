@@ -202,9 +202,14 @@ Public Class FormMain
 
         Catch
             ' start_stop flips the running state, so a failed Invoke while the timer is running
-            ' leaves everything marked as stopped.
-            Call start_stop()
-            myTimer.Dispose()
+            ' leaves everything marked as stopped. Once the window is gone the timer is released;
+            ' a failed frame is stopped on the UI thread and the timer is kept for the next START.
+            If Me.IsDisposed Then
+                Call start_stop()
+                myTimer.Dispose()
+            Else
+                Me.Invoke(New MakeFrameTimerDelegate(AddressOf start_stop))
+            End If
         End Try
 
     End Sub
