@@ -343,12 +343,12 @@ Public Class FormMain
         If myTimerStatus.intStatus = 0 Then 'タイマーがスタート
 
             ' Beat numbers -4 up to 0 are the count-in, and every count-in step lasts as long as
-            ' beat 1. The step advances on frame 1 of each cycle, so it only moves on while beat 1
-            ' is at least 2 frames long, because with one frame "Mod 1" is always 0.
+            ' beat 1. The step advances on frame 1 of each cycle. With a one-frame beat 1 every
+            ' frame is frame 1, and "Mod 1" is always 0, so the check compares with 1 Mod acTime.
             If myBeats.nowBeatNum < -2 Then
                 Call calcChaneVelocity()
                 acTime = myBeats.beat(1).time
-                If myBeats.frnum Mod acTime = 1 Then
+                If myBeats.frnum Mod acTime = 1 Mod acTime Then
                     myBeats.nowBeatNum = myBeats.nowBeatNum + 1
                 End If
                 If myBeats.frnum Mod acTime = 0 Then
@@ -360,7 +360,7 @@ Public Class FormMain
             If myBeats.nowBeatNum = -2 Or myBeats.nowBeatNum = -1 Or myBeats.nowBeatNum = 0 Then 'プレカウント期間
                 Call calcChaneVelocity()
                 acTime = myBeats.beat(1).time
-                If myBeats.frnum Mod acTime = 1 Then
+                If myBeats.frnum Mod acTime = 1 Mod acTime Then
                     If cbSoundOn.Checked = True Then player.Play()
                     myBeats.nowBeatNum = myBeats.nowBeatNum + 1
                 End If
@@ -999,12 +999,18 @@ Public Class FormMain
         Call calcFreeTabTime()
 
         ' A first beat of zero length gets a 2% boundary instead, because the loop below never
-        ' touches beat 1.
-        If myBeats.beat(1).time <= 0 Then myBeats.beat(1).ratio = 2
+        ' touches beat 1. 2% of a short bar can still come to 0, so it also takes one frame from
+        ' beat 2.
+        If myBeats.beat(1).time <= 0 Then
+            myBeats.beat(1).ratio = 2
+            myBeats.beat(1).time = 1
+            myBeats.beat(2).time = myBeats.beat(2).time - 1
+        End If
 
+        ' Beat 7 has no later neighbour, so its one frame is taken from beat 6.
         If (myBeats.beatNum) = 7 And
             (myBeats.beat(7).time <= 0) Then
-            myBeats.beat(7).ratio = 1
+            myBeats.beat(7).time = 1
             myBeats.beat(6).time = myBeats.beat(6).time - 1
         End If
 

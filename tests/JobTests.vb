@@ -107,6 +107,16 @@ Public Class JobTests
                      Assert.Equal({33, 67}, {f.tb2Beat.Value, f.tb3Beat.Value})
                      Assert.False(f.tb4Beat.Enabled)
                      Assert.Equal({"33", "34", "33", "0"}, ratios())
+
+                     f.dudBeatsNum.SelectedIndex = 0
+                     f.dudBeatSpeed.SelectedIndex = 0
+                     f.dudBeatsStd.SelectedIndex = 4
+                     Slide(f.tb2Beat, 0)
+                     Slide(f.tb7Beat, 100)
+                     Dim shown = Record(f.lbNowBeatNum)
+                     f.btnStartStop.PerformClick()
+                     Assert.True(WaitFor(Function() shown.Count >= 10))
+                     Assert.Equal({"-1", "0", "1", "2", "3", "4", "5", "6", "7", "1"}, shown.Take(10))
                  End Sub)
     End Sub
 
