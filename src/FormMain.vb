@@ -1015,14 +1015,17 @@ Public Class FormMain
         End If
 
         ' Each beat from 6 down to 2 that came out at zero or below is given one frame. That frame
-        ' is taken from the longer of its two neighbours, so the bar length does not change.
+        ' is taken from the longer of its two neighbours, so the bar length does not change. A
+        ' later neighbour with one frame or less has none to spare, as it may have just been given
+        ' its own, so the earlier one pays.
         For i = 6 To 2 Step -1
 
             If myBeats.beatNum >= i And myBeats.beat(i).time <= 0 Then
 
                 myBeats.beat(i).time = 1
 
-                If myBeats.beat(i - 1).time > (myBeats.beat(i + 1).time) Then
+                If myBeats.beat(i - 1).time > (myBeats.beat(i + 1).time) Or
+                    myBeats.beat(i + 1).time <= 1 Then
                     myBeats.beat(i - 1).time = myBeats.beat(i - 1).time - 1
                 Else
                     myBeats.beat(i + 1).time = myBeats.beat(i + 1).time - 1

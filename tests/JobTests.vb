@@ -112,7 +112,7 @@ Public Class JobTests
                      f.dudBeatSpeed.SelectedIndex = 0
                      f.dudBeatsStd.SelectedIndex = 4
                      Slide(f.tb2Beat, 0)
-                     Slide(f.tb7Beat, 100)
+                     Slide(f.tb5Beat, 100)
                      Dim shown = Record(f.lbNowBeatNum)
                      f.btnStartStop.PerformClick()
                      Assert.True(WaitFor(Function() shown.Count >= 10))
