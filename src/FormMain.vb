@@ -29,7 +29,7 @@ Public Class FormMain
         dudExpandRatio.SelectedIndex = 4
         dudBeatSpeed.SelectedIndex = 23
         setMyBeats()
-        myTimerStatus.intStatus = 1 ' timer stop
+        myTimerStatus.intStatus = eRun.eStop ' timer stop
         myBeats.frnum = 0
         myBeats.Initialize()
         myBeats.nowBeatNum = -2
@@ -44,7 +44,7 @@ Public Class FormMain
     Private Sub changeInputStatus()
         ' intStatus 0 means running and 1 means stopped. Every setting is locked while the ball
         ' runs, because those values were read only at start.
-        If myTimerStatus.intStatus = 0 Then
+        If myTimerStatus.intStatus = eRun.eStart Then
             dudExpandRatio.Enabled = False
             dudBeatsNum.Enabled = False
             dudBeatSpeed.Enabled = False
@@ -237,8 +237,8 @@ Public Class FormMain
         ' running would have no effect.
         Call setInitBeats()
 
-        If myTimerStatus.intStatus = 1 Then '状態停止なら動作開始する
-            myTimerStatus.intStatus = 0 'startにする
+        If myTimerStatus.intStatus = eRun.eStop Then '状態停止なら動作開始する
+            myTimerStatus.intStatus = eRun.eStart 'startにする
             btnStartStop.Text = "STOP"
             ' A new pair of players is made on every start, and they are disposed on stop.
             player1 = New SoundPlayer(My.Resources.tap1)
@@ -247,7 +247,7 @@ Public Class FormMain
             myTimer.Enabled = True
 
         Else '状態動作中なら動作停止する
-            myTimerStatus.intStatus = 1 'stopにする
+            myTimerStatus.intStatus = eRun.eStop 'stopにする
             btnStartStop.Text = "START"
             player.Stop()
             player.Dispose()
@@ -340,7 +340,7 @@ Public Class FormMain
         acTime = 0
         pastTime = 0
 
-        If myTimerStatus.intStatus = 0 Then 'タイマーがスタート
+        If myTimerStatus.intStatus = eRun.eStart Then 'タイマーがスタート
 
             ' Beat numbers -4 up to 0 are the count-in, and every count-in step lasts as long as
             ' beat 1. The step advances on frame 1 of each cycle. With a one-frame beat 1 every
