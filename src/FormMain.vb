@@ -130,7 +130,7 @@ Public Class FormMain
                     ' The first n-1 beats share allBeat as if there were n + r/100 of them. For
                     ' example, with allBeat 100, 4 beats and 20% this gives 23.8, stored as 24
                     ' each.
-                    myBeats.beat(j).time = CType(Double.Parse(myBeats.allBeat.ToString) / (Double.Parse(myBeats.beatNum.ToString) + Double.Parse(dudExpandRatio.Text) / 100), Integer)
+                    myBeats.beat(j).time = myBeats.allBeat / (myBeats.beatNum + Double.Parse(dudExpandRatio.Text) / 100)
                 Next
 
                 ' The last beat takes the remainder so the bar keeps its length: 100 - 3*24 = 28.
@@ -492,9 +492,9 @@ Public Class FormMain
             End If
 
             If nowFrame < (halfBeats) Then
-                ypos = CType(ypos + fullXpos - (bm * nowFrame + am * nowFrame ^ 2 / 2), Integer)
+                ypos = ypos + fullXpos - (bm * nowFrame + am * nowFrame ^ 2 / 2)
             Else
-                ypos = CType(ypos - am * (nowFrame - halfBeats) ^ 2 / 2, Integer)
+                ypos = ypos - am * (nowFrame - halfBeats) ^ 2 / 2
             End If
 
             myBeats.frnum = myBeats.frnum + 1
@@ -513,7 +513,7 @@ Public Class FormMain
 
     Private Sub drawInitConductor()
 
-        drawConductor(CType(pbConductor.Width / 2 - 20, Integer), pbConductor.Height - 40)
+        drawConductor(pbConductor.Width / 2 - 20, pbConductor.Height - 40)
 
     End Sub
 
