@@ -416,43 +416,43 @@ Public Class FormMain
             Dim ypos As Integer
             Dim xpos As Integer
 
-            Dim fullXpos As Double
+            Dim bounceHeight As Double
             Dim halfBeats As Integer
 
-            Dim tmpInt As Double
-            Dim tmpInt1 As Double
-            Dim frnum2 As Double
-            Dim frnum3 As Double
-            Dim partOfLb As Integer
+            Dim maxY As Double
+            Dim maxX As Double
+            Dim xStep4 As Double
+            Dim xStep3 As Double
+            Dim margin As Integer
 
             Dim nowFrame As Integer
 
             nowFrame = myBeats.frnum
-            partOfLb = 40
+            margin = 40
 
             ' Integer assignment rounds, so an acTime of 25 gives (25.5)/2 = 12.75, which is
             ' stored as 13.
             halfBeats = (acTime + 0.5) / 2
             ' The 40 pixels kept back leave room for the 32-pixel ball and its 2-pixel offset in
             ' drawConductor.
-            tmpInt = pbConductor.Height - partOfLb
+            maxY = pbConductor.Height - margin
             If myBeats.nowBeatNum < 1 Then
                 ' The bounce height is in proportion to beat length over longestBeat, so the
                 ' longest beat reaches the top of the box. For example, with a box height of 475,
-                ' tmpInt is 435 and a beat of half the longest length rises 217.5 pixels.
-                fullXpos = tmpInt * myBeats.beat(1).time / myBeats.longestBeat
+                ' maxY is 435 and a beat of half the longest length rises 217.5 pixels.
+                bounceHeight = maxY * myBeats.beat(1).time / myBeats.longestBeat
             Else
-                fullXpos = tmpInt * myBeats.beat(myBeats.nowBeatNum).time / myBeats.longestBeat / myBeats.ChangeRatio
+                bounceHeight = maxY * myBeats.beat(myBeats.nowBeatNum).time / myBeats.longestBeat / myBeats.ChangeRatio
             End If
             ' The height follows a parabola: the ball is at the bottom at frame 0, peaks at
-            ' fullXpos above the bottom when frame = halfBeats, and lands again at 2*halfBeats.
+            ' bounceHeight above the bottom when frame = halfBeats, and lands again at 2*halfBeats.
             ' With am = -2*full/h² and bm = 2*full/h, we get bm*h + am*h²/2 = full. Screen y grows
-            ' downwards, so the apex is tmpInt - fullXpos.
-            am = -2 * fullXpos / (halfBeats * halfBeats)
+            ' downwards, so the apex is maxY - bounceHeight.
+            am = -2 * bounceHeight / (halfBeats * halfBeats)
             bm = -1 * am * halfBeats
-            ypos = tmpInt - fullXpos
-            tmpInt1 = pbConductor.Width - partOfLb
-            xpos = tmpInt1 / 2
+            ypos = maxY - bounceHeight
+            maxX = pbConductor.Width - margin
+            xpos = maxX / 2
 
             'xposをすごい計算
             '小節あたりの半分のフレーム数ごとに左・右半分に分ける
@@ -464,13 +464,13 @@ Public Class FormMain
                     ' the beat, across to the right edge at three quarters, and back to the centre
                     ' at the end. For example, with width 210 and halfBeats 10, x is 0 at frame 5
                     ' and 210 at frame 15.
-                    frnum2 = tmpInt1 / halfBeats
+                    xStep4 = maxX / halfBeats
                     If nowFrame < halfBeats / 2 Then
-                        xpos = tmpInt1 / 2 - frnum2 * nowFrame
+                        xpos = maxX / 2 - xStep4 * nowFrame
                     ElseIf halfBeats / 2 <= nowFrame And nowFrame < halfBeats * 3 / 2 Then
-                        xpos = frnum2 * nowFrame - tmpInt1 / 2
+                        xpos = xStep4 * nowFrame - maxX / 2
                     Else
-                        xpos = tmpInt1 * 5 / 2 - frnum2 * nowFrame
+                        xpos = maxX * 5 / 2 - xStep4 * nowFrame
                     End If
 
                 End If
@@ -479,20 +479,20 @@ Public Class FormMain
                     ' In three-part mode x reaches the left edge at one third of the beat and the
                     ' right edge at two thirds, then returns to the centre. The middle stretch has
                     ' twice the slope of the two outer ones.
-                    frnum3 = tmpInt1 / (halfBeats * 4 / 3)
+                    xStep3 = maxX / (halfBeats * 4 / 3)
                     If nowFrame < CInt(halfBeats * 2 / 3) Then
-                        xpos = tmpInt1 / 2 - frnum3 * nowFrame
+                        xpos = maxX / 2 - xStep3 * nowFrame
                     ElseIf (CInt(halfBeats * 2 / 3) <= nowFrame And nowFrame < CInt(halfBeats * 4 / 3)) Then
-                        xpos = CInt(frnum3 * nowFrame - tmpInt1 / 2) * 2
+                        xpos = CInt(xStep3 * nowFrame - maxX / 2) * 2
                     Else
-                        xpos = tmpInt1 * 2 - frnum3 * nowFrame
+                        xpos = maxX * 2 - xStep3 * nowFrame
                     End If
 
                 End If
             End If
 
             If nowFrame < (halfBeats) Then
-                ypos = ypos + fullXpos - (bm * nowFrame + am * nowFrame ^ 2 / 2)
+                ypos = ypos + bounceHeight - (bm * nowFrame + am * nowFrame ^ 2 / 2)
             Else
                 ypos = ypos - am * (nowFrame - halfBeats) ^ 2 / 2
             End If
