@@ -335,10 +335,8 @@ Public Class FormMain
 #Region "Make Frame"
     Private Sub makeFrameTimer()
         Dim acTime As Integer
-        Dim pastTime As Integer
 
         acTime = 0
-        pastTime = 0
 
         If myTimerStatus.intStatus = eRun.eStart Then 'タイマーがスタート
 
