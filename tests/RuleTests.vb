@@ -1,4 +1,4 @@
-' The rules that the jobs rest on: the frame length, tap-tempo limits, slider order, tempo curves and the auto stop.
+' The rules that the features rest on: the frame length, tap-tempo limits, slider order, tempo curves and the auto stop.
 Public Class RuleTests
 
     <Fact>

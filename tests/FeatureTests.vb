@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' One test for each job of the program, run from the form as the program joins it.
-Public Class JobTests
+' One test for each feature of the program, run through the form that the program opens.
+Public Class FeatureTests
 
     <Fact>
     Public Sub StartOpensTheMainWindowWithItsDefaultsAndTheAboutBox()
